@@ -48,7 +48,7 @@ Public Class WordSearch
             If Not SearchQuery.Trim = "" Then
                 If System.IO.File.Exists(Application.StartupPath & "\" & SearchQuery.ToUpper & ".txt") Then
                     Dim SR As System.IO.StreamReader = New System.IO.StreamReader(Application.StartupPath & "\" & SearchQuery.ToUpper & ".txt")
-                    AddVersesToResult(SR.ReadToEnd)
+                    AddVersesToResult(SR.ReadToEnd, dataform)
                     SR.Close()
                 End If
                 ' After the full query's file, each shorter prefix is tried too. For "LOVE" that
@@ -58,7 +58,7 @@ Public Class WordSearch
                     Dim FilePath As String = Application.StartupPath & "\" & SearchQuery.ToUpper.Substring(0, i) & ".txt"
                     If System.IO.File.Exists(FilePath) Then
                         Dim SR As System.IO.StreamReader = New System.IO.StreamReader(FilePath)
-                        AddVersesToResult(SR.ReadToEnd())
+                        AddVersesToResult(SR.ReadToEnd(), dataform)
                         SR.Close()
                     End If
                 Next i
@@ -80,7 +80,7 @@ Public Class WordSearch
         End Try
     End Function
 
-    Public Sub AddVersesToResult(ByVal data As String)
+    Public Sub AddVersesToResult(ByVal data As String, ByVal dataform As frmWordSeeker)
         Dim SeparatingChars() As Char = {CChar("|")}
         Dim Words() As String = data.Split(SeparatingChars)
         Dim i As Integer
@@ -134,13 +134,13 @@ Public Class WordSearch
     Public Sub AddToResults(ByVal restext As String, ByVal dataform As frmWordSeeker, ByVal bookname As String, ByVal ref As String)
         Try
             Dim bibleData As Bible = New Bible(String.Empty)
-            Dim specifiedbook As Integer = bibleData.GetBookFromRef(ref, 1)
+            Dim specifiedbook As Integer = GetBookFromRef(ref, 1)
             Dim specifiedchapter As Integer = bibleData.GetChapterFromRef(ref)
             Dim specifiedVerse As Integer = bibleData.GetVerseFromRef(ref)
             bibleData = Nothing
 
             Dim vToInclude As Boolean = True
-            Dim bName As String = BooksOfBible(BH_GetBookFromRef(ref, 1))
+            Dim bName As String = BooksOfBible(GetBookFromRef(ref, 1))
             Dim rtext As String = ref
             vToInclude = True
             Dim NewBookNode, NewChapterNode As Windows.Forms.TreeNode
