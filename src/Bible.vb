@@ -18,8 +18,9 @@ Public Class Bible
     ''' The number after the last ':': 8 for "1 John 4:8"; 0 when there is none.
     ''' </summary>
     Public Function GetVerseFromRef(ByVal ref As String) As Integer
-        If InStrRev(ref, ":") = 0 Then Return 0
-        Return CInt(Val(Mid(ref, InStrRev(ref, ":") + 1)))
+        Dim colon As Integer = InStrRev(ref, ":")
+        If colon = 0 Then Return 0
+        Return CInt(Val(Mid(ref, colon + 1)))
     End Function
 
 End Class

@@ -19,8 +19,9 @@ Public Class CanvasPage
     ''' </summary>
     Public Sub DrawPage(ByVal g As Graphics)
         For Each frame As CanvasFrame In Frames
+            Dim frameRect As New Rectangle(frame.X, frame.Y, frame.Width, frame.Height)
             For Each obj As CanvasObject In frame.Objects
-                obj.DrawObject(g, New Rectangle(frame.X, frame.Y, frame.Width, frame.Height), frame)
+                obj.DrawObject(g, frameRect, frame)
             Next
         Next
     End Sub

@@ -14,6 +14,9 @@ Partial Public Class frmWordSeeker
     Public Keyword As String
     Public SearchState As SearchStates
 
+    Private HeaderFont As New Font("Tahoma", 14, FontStyle.Bold)
+    Private ParagraphFont As New Font("Tahoma", 10)
+
     Public Sub New()
         MyBase.New()
 
@@ -44,8 +47,8 @@ Partial Public Class frmWordSeeker
         If e.Node.Parent Is Nothing Then Exit Sub
         GdCanvas1.AddPage(e.Node.Text, 2)
         Dim page As CanvasPage = GdCanvas1.cPage(GdCanvas1.PageIndex)
-        AddLabel(page.Frames(0), CanvasFrame.FrameType.Header, 0, 40, New Font("Tahoma", 14, FontStyle.Bold), e.Node.Parent.Text)
-        AddLabel(page.Frames(1), CanvasFrame.FrameType.Paragraph, 50, 30, New Font("Tahoma", 10), e.Node.Text)
+        AddLabel(page.Frames(0), CanvasFrame.FrameType.Header, 0, 40, HeaderFont, e.Node.Parent.Text)
+        AddLabel(page.Frames(1), CanvasFrame.FrameType.Paragraph, 50, 30, ParagraphFont, e.Node.Text)
         GdCanvas1.Invalidate()
     End Sub
 
