@@ -102,16 +102,19 @@ Public Class CanvasObject
                             Sizer = t
                             Dim fillbrush As New LinearGradientBrush(Sizer, Color.LightGray, Color.LightGray, LinearGradientMode.Horizontal)
                             g.FillRectangle(fillbrush, Sizer)
+                            fillbrush.Dispose()
                         End If
                         If Me.Highlighted = True Then
                             Dim fillbrush As New LinearGradientBrush(Sizer, Color.Yellow, Color.Yellow, LinearGradientMode.Horizontal)
                             ' The fill is drawn before the text so the text stays on top.
                             g.FillRectangle(fillbrush, Sizer)
+                            fillbrush.Dispose()
                             g.DrawString(Me.Text, drawFont, lgbt, Sizer.X, Sizer.Y)
                         Else
                             g.DrawString(Me.Text, drawFont, Brushes.Black, Sizer.X, Sizer.Y)
                         End If
                     End If
+                    lgbt.Dispose()
             End Select
         Catch ex As System.Exception
             WriteLog(ex.Message & vbCrLf & ex.StackTrace)

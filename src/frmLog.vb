@@ -27,6 +27,7 @@ Partial Public Class frmLog
             RichTextBox1.Select(0, 0)
             MsgBox("Log coppied. You can now paste (CTRL V) this into your email message.")
         Catch ex As System.Exception
+            MsgBox("The log could not be copied: " & ex.Message)
         End Try
     End Sub
 
