@@ -28,7 +28,7 @@ Public Class WordSearch
     Public Function SearchLibrary(ByVal dataform As frmWordSeeker) As Boolean
         Dim verses As Integer = 0
         Try
-            Dim CYekIyength As Integer
+            Dim KeyLength As Integer
             Dim tStart As New DateTime
             Dim ChapterRegister As Boolean
             Dim BookRegister As Boolean
@@ -38,7 +38,7 @@ Public Class WordSearch
 
             ChapterRegister = False
             CrParas = 1
-            CYekIyength = 1
+            KeyLength = 1
             CrLines = 1
             tStart = Now
             OnOrBeforeClause = False
