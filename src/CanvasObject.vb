@@ -72,16 +72,13 @@ Public Class CanvasObject
                     Dim drawFont As Font
                     TextBrush = Color.Black
                     drawFont = Me.TextFont
-                    Dim t As RectangleF
                     Dim Sizer As RectangleF
                     If Me.Highlighted = True Then
-                        t = New RectangleF(owner.X + Me.X, owner.Y + Me.Y, Me.Width, Me.HTextFont.Height)
-                        Sizer = t
+                        Sizer = New RectangleF(owner.X + Me.X, owner.Y + Me.Y, Me.Width, Me.HTextFont.Height)
                     Else
                         ' Unhighlighted text gets extra width of half the font size, e.g. Width
                         ' 100 at size 9 gives 100 + 9\2 = 104.
-                        t = New RectangleF(owner.X + Me.X, owner.Y + Me.Y, Me.Width + CLng(Me.TextFont.Size) \ 2, Me.HTextFont.Height)
-                        Sizer = t
+                        Sizer = New RectangleF(owner.X + Me.X, owner.Y + Me.Y, Me.Width + CLng(Me.TextFont.Size) \ 2, Me.HTextFont.Height)
                     End If
                     ' Skips items that end above the visible area; items below it are still drawn.
                     If Sizer.Bottom <= g.VisibleClipBounds.Top Then Exit Sub
@@ -98,8 +95,7 @@ Public Class CanvasObject
                         If Me.Selected = True Then
                             ' The selected rectangle widens by the full font size and replaces the
                             ' earlier one, so a yellow fill below uses this size too.
-                            t = New RectangleF(owner.X + Me.X, owner.Y + Me.Y, Me.Width + Me.TextFont.Size, Me.HTextFont.Height)
-                            Sizer = t
+                            Sizer = New RectangleF(owner.X + Me.X, owner.Y + Me.Y, Me.Width + Me.TextFont.Size, Me.HTextFont.Height)
                             Dim fillbrush As New LinearGradientBrush(Sizer, Color.LightGray, Color.LightGray, LinearGradientMode.Horizontal)
                             g.FillRectangle(fillbrush, Sizer)
                             fillbrush.Dispose()

@@ -66,9 +66,7 @@ Public Class WordSearch
                 If dataform.SearchState <> frmWordSeeker.SearchStates.WordSearch Then Return False
             End If
 
-            Dim TNow As New DateTime
-            TNow = Now
-            Dim Elapsed As TimeSpan = TNow.Subtract(tStart)
+            Dim Elapsed As TimeSpan = Now.Subtract(tStart)
             ' Gives h:m:s with no zero padding, such as 0:0:3. Fractions of a second are lost.
             TimeTook = Elapsed.Hours & ":" & Elapsed.Minutes & ":" & Elapsed.Seconds
             Return True
