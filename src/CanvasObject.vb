@@ -68,9 +68,9 @@ Public Class CanvasObject
         Try
             Select Case Me.Type
                 Case CanvasObjectType.LabelText
-                    Dim TextBrush As System.Drawing.Color
+                    Dim TextColor As System.Drawing.Color
                     Dim drawFont As Font
-                    TextBrush = Color.Black
+                    TextColor = Color.Black
                     drawFont = Me.TextFont
                     Dim Sizer As RectangleF
                     If Me.Highlighted = True Then
@@ -83,7 +83,7 @@ Public Class CanvasObject
                     ' Skips items that end above the visible area; items below it are still drawn.
                     If Sizer.Bottom <= g.VisibleClipBounds.Top Then Exit Sub
                     ' Both gradient colours match, so this paints solid black.
-                    Dim lgbt As New LinearGradientBrush(Sizer, TextBrush, TextBrush, LinearGradientMode.Horizontal)
+                    Dim lgbt As New LinearGradientBrush(Sizer, TextColor, TextColor, LinearGradientMode.Horizontal)
                     If owner.Type = CanvasFrame.FrameType.Header Then
                         g.DrawString(Me.Text, drawFont, lgbt, Sizer, Me.TextFormat)
                         ' Header frames get a rule along their bottom edge, inset 25 pixels on
